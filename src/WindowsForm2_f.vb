@@ -1,0 +1,60 @@
+Imports Microsoft.VisualBasic
+Imports System
+Imports System.IO
+Imports System.Net.Mail
+Imports System.Windows.Forms
+Imports Microsoft.VisualBasic.FileIO
+Imports System.Runtime.InteropServices
+Imports Microsoft.VisualBasic.DateAndTime
+Imports System.Security.Cryptography
+
+
+Public Class WindowsForm2_f
+    Public Sub button1_Click(ByVal sender As Object, _
+                         ByVal e As System.EventArgs) Handles button1.Click
+        Try
+            ' connection_check is Object, so the comparison with True below is resolved at run
+            ' time.
+            VARIABLES_AZERTY_ABCDE_ALPHA_BETA_DELTA_SOFTWAREZATOR_VARIABLES.connection_check = VelerSoftware_GeneralPlugin_Connecter_Internet.IsConnected()
+            If VARIABLES_AZERTY_ABCDE_ALPHA_BETA_DELTA_SOFTWAREZATOR_VARIABLES.connection_check = True Then
+
+                progressBar1.Visible = True
+                label3.Text = "Downloading the files ..."
+                progressBar1.Value = 10
+                ' Wait=True blocks the UI thread until the downloader exits. The next read expects
+                ' the file in Application.StartupPath. A missing executable throws here and ends
+                ' in the Catch.
+                Shell("aria2c https://news.example/RobloxCPP/News.txt", AppWinStyle.Hide, True)
+                label3.Text = "Loading the file..."
+                ' The string is converted to Integer. Values must stay within 0–100, or the
+                ' assignment throws.
+                progressBar1.Value = "65"
+                ' If the download failed, no file exists and this throws. The Catch shows the
+                ' message, and the bar and status text stay visible.
+                VARIABLES_AZERTY_ABCDE_ALPHA_BETA_DELTA_SOFTWAREZATOR_VARIABLES.read_file = My.Computer.FileSystem.ReadAllText("" & Application.StartupPath & "/News.txt", System.Text.Encoding.Default)
+                progressBar1.Value = "95"
+                label1.Text = "" & VARIABLES_AZERTY_ABCDE_ALPHA_BETA_DELTA_SOFTWAREZATOR_VARIABLES.read_file & ""
+                ' Removed after reading so the next Refresh starts with no file present.
+                My.Computer.FileSystem.DeleteFile("" & Application.StartupPath & "/News.txt", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+                progressBar1.Value = "100"
+                progressBar1.Visible = False
+                label3.Text = ""
+            Else
+                MessageBox.Show("Please connect to the internet and retry again", "RobloxC++", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information).ToString()
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "RobloxCPP", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
+        End Try
+    End Sub
+
+    Public Sub button2_Click(ByVal sender As Object, _
+                         ByVal e As System.EventArgs) Handles button2.Click
+        Try
+            Me.DialogResult = DialogResult.None
+            Me.Close()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "RobloxCPP", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
+        End Try
+    End Sub
+
+End Class
