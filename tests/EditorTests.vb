@@ -5,6 +5,7 @@ Public Class EditorTests
 
     <SetUp>
     Public Sub StartMainWindow()
+        Answer()
         main = New WindowsForm1_f()
         main.Show()
         folder = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
@@ -22,6 +23,20 @@ Public Class EditorTests
         main.richTextBox1.Text = String.Join(vbLf, "int x = 5;", "void setup(){", "  Serial.print(x); // show", "  delay(1000);", "}")
         main.cToLuanToolStripMenuItem.PerformClick()
         Assert.AreEqual(String.Join(vbLf, "local x = 5", "", "  print(x) -- show", "  wait(1000)", "end"), main.richTextBox1.Text)
+    End Sub
+
+    <Test>
+    Public Sub ExampleNotConvertedLoadsKnc()
+        main.pasConvertiToolStripMenuItem.PerformClick()
+        Assert.AreEqual(IO.File.ReadAllText("knc.rbxcpp"), main.richTextBox1.Text)
+        main.cToLuanToolStripMenuItem.PerformClick()
+        Assert.AreEqual(IO.File.ReadAllText("kc.rbxcpp"), main.richTextBox1.Text)
+    End Sub
+
+    <Test>
+    Public Sub ExampleConvertedLoadsKc()
+        main.convertiToolStripMenuItem.PerformClick()
+        Assert.AreEqual(IO.File.ReadAllText("kc.rbxcpp"), main.richTextBox1.Text)
     End Sub
 
     <Test>

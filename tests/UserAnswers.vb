@@ -3,7 +3,8 @@
 ''' <summary>
 ''' Answers the modal windows that a handler shows, as a user would: a timer on the UI thread takes
 ''' each in turn, notes its caption and presses the button with the next given text. A window
-''' without that button is closed unanswered, so that a wrong turn fails the test and does not hang.
+''' without that button, or beyond the answers given, is closed unanswered, so that a wrong turn
+''' fails the test and does not hang it.
 ''' </summary>
 Public Module UserAnswers
     Public ReadOnly Captions As New List(Of String)
@@ -23,8 +24,7 @@ Public Module UserAnswers
         Dim dialog = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
         If dialog Is Nothing Then Return
         Captions.Add(dialog.Text)
-        Dim wanted = Pending.Dequeue()
-        If Pending.Count = 0 Then Clock.Stop()
+        Dim wanted = If(Pending.Count > 0, Pending.Dequeue(), Nothing)
         Dim button = dialog.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = wanted)
         If button Is Nothing Then dialog.Close() Else button.PerformClick()
     End Sub
