@@ -12,6 +12,8 @@ Public Module UserAnswers
     Private WithEvents Clock As New Timer With {.Interval = 200}
 
     Public Sub Answer(ParamArray buttons As String())
+        ' Takes the quit message that an earlier Application.Exit left, which would end a dialog.
+        Application.DoEvents()
         Captions.Clear()
         Pending.Clear()
         For Each button In buttons
@@ -26,6 +28,8 @@ Public Module UserAnswers
         Captions.Add(dialog.Text)
         Dim wanted = If(Pending.Count > 0, Pending.Dequeue(), Nothing)
         Dim button = dialog.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = wanted)
-        If button Is Nothing Then dialog.Close() Else button.PerformClick()
+        ' Pressed from the message loop, as a click comes, and not inside this tick: a dialog that the
+        ' press opens gets ticks of its own.
+        If button Is Nothing Then dialog.BeginInvoke(New MethodInvoker(AddressOf dialog.Close)) Else dialog.BeginInvoke(New MethodInvoker(AddressOf button.PerformClick))
     End Sub
 End Module
