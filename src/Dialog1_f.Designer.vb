@@ -43,6 +43,7 @@ Partial Class Dialog1_f
         '
         'OK_Button
         '
+        Me.OK_Button.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.OK_Button.Location = New System.Drawing.Point(42, 48)
         Me.OK_Button.Name = "OK_Button"
         Me.OK_Button.Size = New System.Drawing.Size(75, 23)

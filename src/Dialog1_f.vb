@@ -3,18 +3,6 @@ Public Class Dialog1_f
                          ByVal e As System.EventArgs) Handles OK_Button.Click
         Try
             VARIABLES_AZERTY_ABCDE_ALPHA_BETA_DELTA_SOFTWAREZATOR_VARIABLES.value_zoom = numericUpDown1.Value
-            Me.DialogResult = System.Windows.Forms.DialogResult.OK
-            Me.Close()
-        Catch ex As Exception
-            MessageBox.Show(ex.Message, "RobloxCPP", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
-        End Try
-    End Sub
-
-    Public Sub Cancel_Button_Click(ByVal sender As Object, _
-                         ByVal e As System.EventArgs) Handles Cancel_Button.Click
-        Try
-            Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
-            Me.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "RobloxCPP", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
         End Try
