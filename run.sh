@@ -40,5 +40,5 @@ if [ "$1" = test ]; then
     dotnet test "$project" --no-build -nologo "${@:2}"
 else
     cd "$out"
-    ./RobloxCPP RobloxCPP.exe "$@"
+    ./RobloxCPP "$out/RobloxCPP.exe" "$@"
 fi
