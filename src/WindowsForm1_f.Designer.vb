@@ -261,11 +261,11 @@ Partial Class WindowsForm1_f
         '
         'openFileDialog1
         '
-        Me.openFileDialog1.Filter = "*.rbxcpp*|"
+        Me.openFileDialog1.Filter = "*.rbxcpp|*.rbxcpp"
         '
         'saveFileDialog1
         '
-        Me.saveFileDialog1.Filter = "*.rbxcpp*|"
+        Me.saveFileDialog1.Filter = "*.rbxcpp|*.rbxcpp"
         '
         'colorDialog1
         '

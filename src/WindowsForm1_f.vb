@@ -109,7 +109,7 @@ Public Class WindowsForm1_f
             End If
 
             lecture_of_richtextbox = Me.richTextBox1.Text
-            My.Computer.FileSystem.WriteAllText("" & chemin_save_as & ".rbxcpp", "" & lecture_of_richtextbox & "", False)
+            My.Computer.FileSystem.WriteAllText("" & chemin_save_as & If(chemin_save_as.EndsWith(".rbxcpp"), "", ".rbxcpp"), "" & lecture_of_richtextbox & "", False)
 
         Catch ex As Exception
 

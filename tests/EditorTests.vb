@@ -79,6 +79,13 @@ Public Class EditorTests
         main.ouvrirUnProjectToolStripMenuItem.PerformClick()
         Assert.AreEqual("void loop(){}", main.richTextBox1.Text)
 
+        ' A name typed without its extension: the dialog's filter adds it.
+        main.richTextBox1.Text = ""
+        main.openFileDialog1.FileName = IO.Path.Combine(folder, "project")
+        Answer("Open")
+        main.ouvrirUnProjectToolStripMenuItem.PerformClick()
+        Assert.AreEqual("void loop(){}", main.richTextBox1.Text)
+
         main.openFileDialog1.FileName = IO.Path.Combine(folder, "notes.txt")
         Answer("Open")
         main.ouvrirUnProjectToolStripMenuItem.PerformClick()
