@@ -302,8 +302,9 @@ Public Class WindowsForm1_f
     Sub color(sender As Object, e As EventArgs) Handles colorToolStripMenuItem.Click
 
         Try
-            Me.colorDialog1.ShowDialog()
-            Me.richTextBox1.SelectionColor = Me.colorDialog1.Color
+            If Me.colorDialog1.ShowDialog() = DialogResult.OK Then
+                Me.richTextBox1.SelectionColor = Me.colorDialog1.Color
+            End If
         Catch ex As Exception
             MessageBox.Show(ex.Message, "RobloxCPP", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
