@@ -47,18 +47,18 @@ Public Class WindowsForm1_f
             conncted_yes_or_no = IsConnected()
 
             If conncted_yes_or_no = True Then
-                Shell("aria2c https://app.example/RobloxCPP/version.txt", AppWinStyle.Hide, True, -1)
+                Shell("aria2c --allow-overwrite=true -d """ & Application.StartupPath & """ https://app.example/RobloxCPP/version.txt", AppWinStyle.Hide, True, -1)
                 lecture_of_the_recent_version = My.Computer.FileSystem.ReadAllText("" + Application.StartupPath + "/version.txt", System.Text.Encoding.Default)
                 version_of_software = My.Application.Info.Version.ToString
 
-                If version_of_software < "" & lecture_of_the_recent_version & "" Then
-                    Shell("aria2c https://app.example/RobloxCPP/updateDiscreption.txt", AppWinStyle.Hide, True, -1)
+                If New Version(version_of_software) < New Version(lecture_of_the_recent_version) Then
+                    Shell("aria2c --allow-overwrite=true -d """ & Application.StartupPath & """ https://app.example/RobloxCPP/updateDiscreption.txt", AppWinStyle.Hide, True, -1)
                     discreption_of_update = My.Computer.FileSystem.ReadAllText("" + Application.StartupPath + "/updateDiscreption.txt", System.Text.Encoding.Default)
                     reponce_of_the_mise_a_jour = MessageBox.Show("Une mise à jour disponible peut être installer " + System.Environment.NewLine + "Version : " & lecture_of_the_recent_version & "" & System.Environment.NewLine & "Description :" & System.Environment.NewLine & "" & discreption_of_update & "" & System.Environment.NewLine & "" & System.Environment.NewLine & "Voulez-vous l'installer ?", "RobloxC++", MessageBoxButtons.OKCancel, MessageBoxIcon.Information).ToString
                     If reponce_of_the_mise_a_jour = "OK" Then
                         My.Computer.FileSystem.DeleteFile("" + Application.StartupPath + "/updateDiscreption.txt", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
                         My.Computer.FileSystem.DeleteFile("" + Application.StartupPath + "/version.txt", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
-                        Shell("aria2c https://app.example/RobloxCPP/Update.exe", AppWinStyle.Hide, True, -1)
+                        Shell("aria2c --allow-overwrite=true -d """ & Application.StartupPath & """ https://app.example/RobloxCPP/Update.exe", AppWinStyle.Hide, True, -1)
                         reponce_of_the_mise_a_jour = MessageBox.Show("La mise à jour a été installé avec succés,vous voulez que nous enregistre votre project avant que nous arréte le logiciel ?", "RobloxC++", MessageBoxButtons.OKCancel, MessageBoxIcon.Information).ToString
                         If reponce_of_the_mise_a_jour = "OK" Then
                             recherche_dossier = My.Computer.FileSystem.DirectoryExists("" + System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) + "/Mes Projects RobloxCPP")

@@ -24,7 +24,7 @@ Public Class WindowsForm2_f
                 ' Wait=True blocks the UI thread until the downloader exits. The next read expects
                 ' the file in Application.StartupPath. A missing executable throws here and ends
                 ' in the Catch.
-                Shell("aria2c https://news.example/RobloxCPP/News.txt", AppWinStyle.Hide, True)
+                Shell("aria2c --allow-overwrite=true -d """ & Application.StartupPath & """ https://news.example/RobloxCPP/News.txt", AppWinStyle.Hide, True)
                 label3.Text = "Loading the file..."
                 ' The string is converted to Integer. Values must stay within 0–100, or the
                 ' assignment throws.
