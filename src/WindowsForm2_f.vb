@@ -15,8 +15,8 @@ Public Class WindowsForm2_f
         Try
             ' connection_check is Object, so the comparison with True below is resolved at run
             ' time.
-            VARIABLES_AZERTY_ABCDE_ALPHA_BETA_DELTA_SOFTWAREZATOR_VARIABLES.connection_check = VelerSoftware_GeneralPlugin_Connecter_Internet.IsConnected()
-            If VARIABLES_AZERTY_ABCDE_ALPHA_BETA_DELTA_SOFTWAREZATOR_VARIABLES.connection_check = True Then
+            ProgramVariables.connection_check = VelerSoftware_GeneralPlugin_Connecter_Internet.IsConnected()
+            If ProgramVariables.connection_check = True Then
 
                 progressBar1.Visible = True
                 label3.Text = "Downloading the files ..."
@@ -31,9 +31,9 @@ Public Class WindowsForm2_f
                 progressBar1.Value = "65"
                 ' If the download failed, no file exists and this throws. The Catch shows the
                 ' message, and the bar and status text stay visible.
-                VARIABLES_AZERTY_ABCDE_ALPHA_BETA_DELTA_SOFTWAREZATOR_VARIABLES.read_file = My.Computer.FileSystem.ReadAllText("" & Application.StartupPath & "/News.txt", System.Text.Encoding.Default)
+                ProgramVariables.read_file = My.Computer.FileSystem.ReadAllText("" & Application.StartupPath & "/News.txt", System.Text.Encoding.Default)
                 progressBar1.Value = "95"
-                label1.Text = "" & VARIABLES_AZERTY_ABCDE_ALPHA_BETA_DELTA_SOFTWAREZATOR_VARIABLES.read_file & ""
+                label1.Text = "" & ProgramVariables.read_file & ""
                 ' Removed after reading so the next Refresh starts with no file present.
                 My.Computer.FileSystem.DeleteFile("" & Application.StartupPath & "/News.txt", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
                 progressBar1.Value = "100"

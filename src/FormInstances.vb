@@ -5,7 +5,7 @@ Imports Microsoft.VisualBasic.FileIO
 Imports Microsoft.VisualBasic.DateAndTime
 Imports System.Security.Cryptography
 
-Public Module VARIABLES_AZERTY_ABCDE_ALPHA_BETA_DELTA_FORMS_SOFTWAREZATOR_VARIABLES
+Public Module FormInstances
     ''' <summary>
     ''' Each form is created when this module is first accessed, and the same object is returned on
     ''' every later read.

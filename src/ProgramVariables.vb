@@ -14,7 +14,7 @@ Imports System.Security.Cryptography
 ''' Shared program-wide state. Members with no As clause are typed Object, start as Nothing, and are
 ''' compared late-bound.
 ''' </summary>
-Public Module VARIABLES_AZERTY_ABCDE_ALPHA_BETA_DELTA_SOFTWAREZATOR_VARIABLES
+Public Module ProgramVariables
     Public VARIABLES_SOFTWAREZATOR_CURRENT_PLUGIN_VARIABLES As String
     Public answer_of_update
     Public check_internet_whats_news_dialog
