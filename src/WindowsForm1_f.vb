@@ -40,7 +40,7 @@ Public Class WindowsForm1_f
 
     End Sub
 
-    Sub update(sender As Object, e As EventArgs) Handles rechercherDesMiseÀJoursToolStripMenuItem.Click
+    Sub check_for_updates(sender As Object, e As EventArgs) Handles rechercherDesMiseÀJoursToolStripMenuItem.Click
 
         Try
 
@@ -158,7 +158,7 @@ Public Class WindowsForm1_f
 
     End Sub
 
-    Sub close(sender As Object, e As EventArgs) Handles fermerLeProgrammeToolStripMenuItem.Click
+    Sub close_program(sender As Object, e As EventArgs) Handles fermerLeProgrammeToolStripMenuItem.Click
 
         Try
             Application.Exit()
