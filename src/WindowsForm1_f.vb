@@ -19,14 +19,13 @@ Public Class WindowsForm1_f
             End If
         Next
 
-        If (My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\NET Framework Setup\NDP\v3.5", "Version", Nothing) Is Nothing) = True Then
+        If My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\NET Framework Setup\NDP\v3.5", "Version", Nothing) Is Nothing Then
             MessageBox.Show("The .Net Framework 3.5 was not found. RobloxCPP can't start without it. Please install the .Net Framework 3.5 and try again.", "RobloxC++", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Process.Start("http://www.microsoft.com/downloads/details.aspx?FamilyId=333325FD-AE52-4E35-B531-508D977D32A6&displaylang=fr")
             End
         End If
 
         My.Resources.Culture = Globalization.CultureInfo.InvariantCulture
-        My.Resources.Culture = My.Resources.Culture
         Application.SetCompatibleTextRenderingDefault(False)
 
         For Each Argument As String In Environment.GetCommandLineArgs
@@ -47,18 +46,18 @@ Public Class WindowsForm1_f
             conncted_yes_or_no = IsConnected()
 
             If conncted_yes_or_no = True Then
-                Shell("aria2c --allow-overwrite=true -d """ & Application.StartupPath & """ https://app.example/RobloxCPP/version.txt", AppWinStyle.Hide, True, -1)
+                Shell("aria2c --allow-overwrite=true -d """ & Application.StartupPath & """ https://app.example/RobloxCPP/version.txt", AppWinStyle.Hide, True)
                 lecture_of_the_recent_version = My.Computer.FileSystem.ReadAllText("" + Application.StartupPath + "/version.txt", System.Text.Encoding.Default)
                 version_of_software = My.Application.Info.Version.ToString
 
                 If New Version(version_of_software) < New Version(lecture_of_the_recent_version) Then
-                    Shell("aria2c --allow-overwrite=true -d """ & Application.StartupPath & """ https://app.example/RobloxCPP/updateDiscreption.txt", AppWinStyle.Hide, True, -1)
+                    Shell("aria2c --allow-overwrite=true -d """ & Application.StartupPath & """ https://app.example/RobloxCPP/updateDiscreption.txt", AppWinStyle.Hide, True)
                     discreption_of_update = My.Computer.FileSystem.ReadAllText("" + Application.StartupPath + "/updateDiscreption.txt", System.Text.Encoding.Default)
                     reponce_of_the_mise_a_jour = MessageBox.Show("Une mise à jour disponible peut être installer " + System.Environment.NewLine + "Version : " & lecture_of_the_recent_version & "" & System.Environment.NewLine & "Description :" & System.Environment.NewLine & "" & discreption_of_update & "" & System.Environment.NewLine & "" & System.Environment.NewLine & "Voulez-vous l'installer ?", "RobloxC++", MessageBoxButtons.OKCancel, MessageBoxIcon.Information).ToString
                     If reponce_of_the_mise_a_jour = "OK" Then
                         My.Computer.FileSystem.DeleteFile("" + Application.StartupPath + "/updateDiscreption.txt", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
                         My.Computer.FileSystem.DeleteFile("" + Application.StartupPath + "/version.txt", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
-                        Shell("aria2c --allow-overwrite=true -d """ & Application.StartupPath & """ https://app.example/RobloxCPP/Update.exe", AppWinStyle.Hide, True, -1)
+                        Shell("aria2c --allow-overwrite=true -d """ & Application.StartupPath & """ https://app.example/RobloxCPP/Update.exe", AppWinStyle.Hide, True)
                         reponce_of_the_mise_a_jour = MessageBox.Show("La mise à jour a été installé avec succés,vous voulez que nous enregistre votre project avant que nous arréte le logiciel ?", "RobloxC++", MessageBoxButtons.OKCancel, MessageBoxIcon.Information).ToString
                         If reponce_of_the_mise_a_jour = "OK" Then
                             recherche_dossier = My.Computer.FileSystem.DirectoryExists("" + System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) + "/Mes Projects RobloxCPP")
@@ -84,10 +83,10 @@ Public Class WindowsForm1_f
                     End If
                 Else
                     My.Computer.FileSystem.DeleteFile("" + Application.StartupPath + "/version.txt", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
-                    MessageBox.Show("Vous avez une version recent de logiciel" + System.Environment.NewLine + "Version : " & lecture_of_the_recent_version & "", "RobloxC++", MessageBoxButtons.OK, MessageBoxIcon.Information).ToString()
+                    MessageBox.Show("Vous avez une version recent de logiciel" + System.Environment.NewLine + "Version : " & lecture_of_the_recent_version & "", "RobloxC++", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
             Else
-                MessageBox.Show("Vous n'etes pas connecter a l'internet", "RobloxC++", MessageBoxButtons.OK, MessageBoxIcon.Warning).ToString()
+                MessageBox.Show("Vous n'etes pas connecter a l'internet", "RobloxC++", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If
 
         Catch ex As Exception
@@ -229,7 +228,7 @@ Public Class WindowsForm1_f
             LabelStat.Visible = True
             ProgressBarstat.Visible = True
             LabelStat.Text = "Chargement"
-            ProgressBarstat.Value = "10"
+            ProgressBarstat.Value = 10
 
             name_file_open = Me.openFileDialog1.SafeFileName
 
@@ -243,12 +242,12 @@ Public Class WindowsForm1_f
                 Me.richTextBox1.Text = "" & lecture_open_file & ""
 
                 LabelStat.Text = "Le project a été chargé avec succés"
-                ProgressBarstat.Value = "100"
+                ProgressBarstat.Value = 100
                 LabelStat.Visible = False
                 ProgressBarstat.Visible = False
 
             Else
-                ProgressBarstat.Value = "25"
+                ProgressBarstat.Value = 25
                 LabelStat.Text = "Le fichier n'est pas valide"
                 ProgressBarstat.Visible = False
                 LabelStat.Visible = False

@@ -26,21 +26,19 @@ Public Class WindowsForm2_f
                 ' in the Catch.
                 Shell("aria2c --allow-overwrite=true -d """ & Application.StartupPath & """ https://news.example/RobloxCPP/News.txt", AppWinStyle.Hide, True)
                 label3.Text = "Loading the file..."
-                ' The string is converted to Integer. Values must stay within 0–100, or the
-                ' assignment throws.
-                progressBar1.Value = "65"
+                progressBar1.Value = 65
                 ' If the download failed, no file exists and this throws. The Catch shows the
                 ' message, and the bar and status text stay visible.
                 ProgramVariables.read_file = My.Computer.FileSystem.ReadAllText("" & Application.StartupPath & "/News.txt", System.Text.Encoding.Default)
-                progressBar1.Value = "95"
+                progressBar1.Value = 95
                 label1.Text = "" & ProgramVariables.read_file & ""
                 ' Removed after reading so the next Refresh starts with no file present.
                 My.Computer.FileSystem.DeleteFile("" & Application.StartupPath & "/News.txt", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
-                progressBar1.Value = "100"
+                progressBar1.Value = 100
                 progressBar1.Visible = False
                 label3.Text = ""
             Else
-                MessageBox.Show("Please connect to the internet and retry again", "RobloxC++", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information).ToString()
+                MessageBox.Show("Please connect to the internet and retry again", "RobloxC++", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message, "RobloxCPP", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
