@@ -47,29 +47,29 @@ Public Class WindowsForm1_f
 
             If conncted_yes_or_no = True Then
                 Shell("aria2c --allow-overwrite=true -d """ & Application.StartupPath & """ https://app.example/RobloxCPP/version.txt", AppWinStyle.Hide, True)
-                lecture_of_the_recent_version = My.Computer.FileSystem.ReadAllText("" + Application.StartupPath + "/version.txt", System.Text.Encoding.Default)
+                lecture_of_the_recent_version = My.Computer.FileSystem.ReadAllText(Application.StartupPath + "/version.txt", System.Text.Encoding.Default)
                 version_of_software = My.Application.Info.Version.ToString
 
                 If New Version(version_of_software) < New Version(lecture_of_the_recent_version) Then
                     Shell("aria2c --allow-overwrite=true -d """ & Application.StartupPath & """ https://app.example/RobloxCPP/updateDiscreption.txt", AppWinStyle.Hide, True)
-                    discreption_of_update = My.Computer.FileSystem.ReadAllText("" + Application.StartupPath + "/updateDiscreption.txt", System.Text.Encoding.Default)
-                    reponce_of_the_mise_a_jour = MessageBox.Show("Une mise à jour disponible peut être installer " + System.Environment.NewLine + "Version : " & lecture_of_the_recent_version & "" & System.Environment.NewLine & "Description :" & System.Environment.NewLine & "" & discreption_of_update & "" & System.Environment.NewLine & "" & System.Environment.NewLine & "Voulez-vous l'installer ?", "RobloxC++", MessageBoxButtons.OKCancel, MessageBoxIcon.Information).ToString
+                    discreption_of_update = My.Computer.FileSystem.ReadAllText(Application.StartupPath + "/updateDiscreption.txt", System.Text.Encoding.Default)
+                    reponce_of_the_mise_a_jour = MessageBox.Show("Une mise à jour disponible peut être installer " + System.Environment.NewLine + "Version : " & lecture_of_the_recent_version & System.Environment.NewLine & "Description :" & System.Environment.NewLine & discreption_of_update & System.Environment.NewLine & System.Environment.NewLine & "Voulez-vous l'installer ?", "RobloxC++", MessageBoxButtons.OKCancel, MessageBoxIcon.Information).ToString
                     If reponce_of_the_mise_a_jour = "OK" Then
-                        My.Computer.FileSystem.DeleteFile("" + Application.StartupPath + "/updateDiscreption.txt", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
-                        My.Computer.FileSystem.DeleteFile("" + Application.StartupPath + "/version.txt", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+                        My.Computer.FileSystem.DeleteFile(Application.StartupPath + "/updateDiscreption.txt", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+                        My.Computer.FileSystem.DeleteFile(Application.StartupPath + "/version.txt", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
                         Shell("aria2c --allow-overwrite=true -d """ & Application.StartupPath & """ https://app.example/RobloxCPP/Update.exe", AppWinStyle.Hide, True)
                         reponce_of_the_mise_a_jour = MessageBox.Show("La mise à jour a été installé avec succés,vous voulez que nous enregistre votre project avant que nous arréte le logiciel ?", "RobloxC++", MessageBoxButtons.OKCancel, MessageBoxIcon.Information).ToString
                         If reponce_of_the_mise_a_jour = "OK" Then
-                            recherche_dossier = My.Computer.FileSystem.DirectoryExists("" + System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) + "/Mes Projects RobloxCPP")
+                            recherche_dossier = My.Computer.FileSystem.DirectoryExists(System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) + "/Mes Projects RobloxCPP")
                             If recherche_dossier = False Then
-                                My.Computer.FileSystem.CreateDirectory("" + System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) + "/Mes Projects RobloxCPP")
+                                My.Computer.FileSystem.CreateDirectory(System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) + "/Mes Projects RobloxCPP")
                                 lecture_of_richtextbox = Me.richTextBox1.Text
-                                My.Computer.FileSystem.WriteAllText("" + System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) + "/Mes Projects RobloxCPP/1.rbxcpp", "" & lecture_of_richtextbox & "", False)
+                                My.Computer.FileSystem.WriteAllText(System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) + "/Mes Projects RobloxCPP/1.rbxcpp", lecture_of_richtextbox, False)
                                 Application.Exit()
                                 Process.Start("script.bat")
                             Else
                                 lecture_of_richtextbox = Me.richTextBox1.Text
-                                My.Computer.FileSystem.WriteAllText("" + System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) + "/Mes Projects RobloxCPP/1.rbxcpp", "" & lecture_of_richtextbox & "", False)
+                                My.Computer.FileSystem.WriteAllText(System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) + "/Mes Projects RobloxCPP/1.rbxcpp", lecture_of_richtextbox, False)
                                 Application.Exit()
                                 Process.Start("Updater.exe")
                             End If
@@ -78,12 +78,12 @@ Public Class WindowsForm1_f
                             Process.Start("Updater.exe")
                         End If
                     Else
-                        My.Computer.FileSystem.DeleteFile("" + Application.StartupPath + "/updateDiscreption.txt", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
-                        My.Computer.FileSystem.DeleteFile("" + Application.StartupPath + "/version.txt", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+                        My.Computer.FileSystem.DeleteFile(Application.StartupPath + "/updateDiscreption.txt", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+                        My.Computer.FileSystem.DeleteFile(Application.StartupPath + "/version.txt", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
                     End If
                 Else
-                    My.Computer.FileSystem.DeleteFile("" + Application.StartupPath + "/version.txt", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
-                    MessageBox.Show("Vous avez une version recent de logiciel" + System.Environment.NewLine + "Version : " & lecture_of_the_recent_version & "", "RobloxC++", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    My.Computer.FileSystem.DeleteFile(Application.StartupPath + "/version.txt", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+                    MessageBox.Show("Vous avez une version recent de logiciel" + System.Environment.NewLine + "Version : " & lecture_of_the_recent_version, "RobloxC++", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
             Else
                 MessageBox.Show("Vous n'etes pas connecter a l'internet", "RobloxC++", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -108,7 +108,7 @@ Public Class WindowsForm1_f
             End If
 
             lecture_of_richtextbox = Me.richTextBox1.Text
-            My.Computer.FileSystem.WriteAllText("" & chemin_save_as & If(chemin_save_as.EndsWith(".rbxcpp"), "", ".rbxcpp"), "" & lecture_of_richtextbox & "", False)
+            My.Computer.FileSystem.WriteAllText(chemin_save_as & If(chemin_save_as.EndsWith(".rbxcpp"), "", ".rbxcpp"), lecture_of_richtextbox, False)
 
         Catch ex As Exception
 
@@ -122,7 +122,7 @@ Public Class WindowsForm1_f
 
         Try
             lecture_open_file = My.Computer.FileSystem.ReadAllText("knc.rbxcpp", System.Text.Encoding.Default)
-            Me.richTextBox1.Text = "" & lecture_open_file & ""
+            Me.richTextBox1.Text = lecture_open_file
 
         Catch ex As Exception
 
@@ -234,12 +234,12 @@ Public Class WindowsForm1_f
 
             chemin_open_file = Me.openFileDialog1.FileName
 
-            extention_open_file = My.Computer.FileSystem.GetFileInfo("" & name_file_open & "").Extension
+            extention_open_file = My.Computer.FileSystem.GetFileInfo(name_file_open).Extension
             If extention_open_file = ".rbxcpp" Then
 
-                lecture_open_file = My.Computer.FileSystem.ReadAllText("" & chemin_open_file & "", System.Text.Encoding.Default)
+                lecture_open_file = My.Computer.FileSystem.ReadAllText(chemin_open_file, System.Text.Encoding.Default)
 
-                Me.richTextBox1.Text = "" & lecture_open_file & ""
+                Me.richTextBox1.Text = lecture_open_file
 
                 LabelStat.Text = "Le project a été chargé avec succés"
                 ProgressBarstat.Value = 100
@@ -291,7 +291,7 @@ Public Class WindowsForm1_f
 
         Try
             lecture_open_file = My.Computer.FileSystem.ReadAllText("kc.rbxcpp", System.Text.Encoding.Default)
-            Me.richTextBox1.Text = "" & lecture_open_file & ""
+            Me.richTextBox1.Text = lecture_open_file
         Catch ex As Exception
             MessageBox.Show(ex.Message, "RobloxCPP", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try

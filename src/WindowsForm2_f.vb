@@ -29,11 +29,11 @@ Public Class WindowsForm2_f
                 progressBar1.Value = 65
                 ' If the download failed, no file exists and this throws. The Catch shows the
                 ' message, and the bar and status text stay visible.
-                ProgramVariables.read_file = My.Computer.FileSystem.ReadAllText("" & Application.StartupPath & "/News.txt", System.Text.Encoding.Default)
+                ProgramVariables.read_file = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "/News.txt", System.Text.Encoding.Default)
                 progressBar1.Value = 95
-                label1.Text = "" & ProgramVariables.read_file & ""
+                label1.Text = ProgramVariables.read_file
                 ' Removed after reading so the next Refresh starts with no file present.
-                My.Computer.FileSystem.DeleteFile("" & Application.StartupPath & "/News.txt", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+                My.Computer.FileSystem.DeleteFile(Application.StartupPath & "/News.txt", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
                 progressBar1.Value = 100
                 progressBar1.Visible = False
                 label3.Text = ""
